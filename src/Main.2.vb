@@ -19,28 +19,28 @@ Partial Public Class Main
         If True Then
             ' Bitmap.FromFile throws if a button image is missing, which stops the rest of the
             ' load. Each image file stays locked while its bitmap is in use.
-            Button22.Image = Bitmap.FromFile(crntDir + "\btn\btn1.gif")
-            Button23.Image = Bitmap.FromFile(crntDir + "\btn\btn2.gif")
-            Button24.Image = Bitmap.FromFile(crntDir + "\btn\btn4.gif")
-            Button10.Image = Bitmap.FromFile(crntDir + "\btn\btn_b1.gif")
-            Button11.Image = Bitmap.FromFile(crntDir + "\btn\btn_b2.gif")
-            Button12.Image = Bitmap.FromFile(crntDir + "\btn\btn_b3.gif")
-            Button13.Image = Bitmap.FromFile(crntDir + "\btn\btn_b4.gif")
-            Button14.Image = Bitmap.FromFile(crntDir + "\btn\btn_z5.gif")
-            Button15.Image = Bitmap.FromFile(crntDir + "\btn\btn_z4.gif")
-            btn_End.Image = Bitmap.FromFile(crntDir + "\btn\btn_end.gif")
-            Button16.Image = Bitmap.FromFile(crntDir + "\btn\btn_tb1.gif")
-            Button17.Image = Bitmap.FromFile(crntDir + "\btn\btn_tb2.gif")
-            Button18.Image = Bitmap.FromFile(crntDir + "\btn\btn_tb3.gif")
-            Button19.Image = Bitmap.FromFile(crntDir + "\btn\btn_tb4.gif")
-            Button20.Image = Bitmap.FromFile(crntDir + "\btn\btn_tb5.gif")
-            Button21.Image = Bitmap.FromFile(crntDir + "\btn\btn_tb6.gif")
-            btn_SetFolda.Image = Bitmap.FromFile(crntDir + "\btn\btn_f1.gif")
-            btn_Search.Image = Bitmap.FromFile(crntDir + "\btn\btn_f2.gif")
-            btn_Snap.Image = Bitmap.FromFile(crntDir + "\btn\btn_snp.gif")
-            btn_Tn.Image = Bitmap.FromFile(crntDir + "\btn\btn_tn.gif")
-            btn_Back.Image = Bitmap.FromFile(crntDir + "\btn\btn_back.gif")
-            btn_Next.Image = Bitmap.FromFile(crntDir + "\btn\btn_next.gif")
+            Button22.Image = Bitmap.FromFile(crntDir + "/btn/btn1.gif")
+            Button23.Image = Bitmap.FromFile(crntDir + "/btn/btn2.gif")
+            Button24.Image = Bitmap.FromFile(crntDir + "/btn/btn4.gif")
+            Button10.Image = Bitmap.FromFile(crntDir + "/btn/btn_b1.gif")
+            Button11.Image = Bitmap.FromFile(crntDir + "/btn/btn_b2.gif")
+            Button12.Image = Bitmap.FromFile(crntDir + "/btn/btn_b3.gif")
+            Button13.Image = Bitmap.FromFile(crntDir + "/btn/btn_b4.gif")
+            Button14.Image = Bitmap.FromFile(crntDir + "/btn/btn_z5.gif")
+            Button15.Image = Bitmap.FromFile(crntDir + "/btn/btn_z4.gif")
+            btn_End.Image = Bitmap.FromFile(crntDir + "/btn/btn_end.gif")
+            Button16.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb1.gif")
+            Button17.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb2.gif")
+            Button18.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb3.gif")
+            Button19.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb4.gif")
+            Button20.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb5.gif")
+            Button21.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb6.gif")
+            btn_SetFolda.Image = Bitmap.FromFile(crntDir + "/btn/btn_f1.gif")
+            btn_Search.Image = Bitmap.FromFile(crntDir + "/btn/btn_f2.gif")
+            btn_Snap.Image = Bitmap.FromFile(crntDir + "/btn/btn_snp.gif")
+            btn_Tn.Image = Bitmap.FromFile(crntDir + "/btn/btn_tn.gif")
+            btn_Back.Image = Bitmap.FromFile(crntDir + "/btn/btn_back.gif")
+            btn_Next.Image = Bitmap.FromFile(crntDir + "/btn/btn_next.gif")
 
         End If
         pnl_Thumb.BorderStyle = BorderStyle.None
@@ -69,7 +69,7 @@ Partial Public Class Main
         pic_thumb.Height = Int(thumbY * thumbR)
         pic_thumb.Dock = DockStyle.Top
         aPD.Picture = Pic_Zoom
-        aPD.OpenPicFile(crntDir + "\btn\main.jpg")
+        aPD.OpenPicFile(crntDir + "/btn/main.jpg")
         aPD.PrevWidth = MyPreWidth
         Set_WIDTH_HEIGHT()
         Dim Index As Integer
@@ -105,7 +105,7 @@ Partial Public Class Main
         Else
             ' If the saved folder no longer exists, the sample folder is used. FldPath keeps this
             ' change even when the dialog is cancelled.
-            FldPath = crntDir + "\sample"
+            FldPath = crntDir + "/sample"
         End If
 
         '開いている場所
@@ -133,5 +133,55 @@ Partial Public Class Main
         End If
         ' ダイアログオブジェクトの解放
         dlg.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Sets the preview's height from its width, keeping the aspect of Img.
+    ''' </summary>
+    Sub Set_WIDTH_HEIGHT()
+        aPD.PrevHeight = Img.Height / (Img.Width / aPD.PrevWidth)
+        MyPreHeight = aPD.PrevHeight
+    End Sub
+
+    '検索中止フラグ
+    Dim flag_StopSh As Boolean
+
+    ''' <summary>
+    ''' Lists the pictures of the folder (and its subfolders when chk_Subfld is checked) whose
+    ''' extension List_Sukin holds and whose name contains txt_Word: the names in ListPicFile, the
+    ''' full paths at the same index in ListPicBack.
+    ''' </summary>
+    Sub GetAllFiles(ByVal folder As String)
+        ListPicFile.Items.Clear()
+        ListPicBack.Items.Clear()
+        flag_StopSh = False
+        btn_StopSh.Visible = True
+        Try
+            Dim files() As String = IO.Directory.GetFiles(folder, "*", IIf(chk_Subfld.Checked, IO.SearchOption.AllDirectories, IO.SearchOption.TopDirectoryOnly))
+            Array.Sort(files)
+            For Each file As String In files
+                '中止ボタンを受け付ける
+                Application.DoEvents()
+                If flag_StopSh = True Then
+                    Exit For
+                End If
+                If List_Sukin.Items.Contains(IO.Path.GetExtension(file).TrimStart(".")) And IO.Path.GetFileName(file).Contains(txt_Word.Text) Then
+                    ListPicFile.Items.Add(IO.Path.GetFileName(file))
+                    ListPicBack.Items.Add(file)
+                End If
+            Next
+        Catch ex As Exception
+            'ログリストへの追加
+            list_Err.Items.Add("処理：ファイル検索" & ex.ToString)
+        End Try
+        btn_StopSh.Visible = False
+    End Sub
+
+    Private Sub btn_Search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Search.Click
+        Call GetAllFiles(FldPath)
+    End Sub
+
+    Private Sub btn_StopSh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_StopSh.Click
+        flag_StopSh = True
     End Sub
 End Class
