@@ -40,6 +40,7 @@ Module LoadSave
                 If SplitLine(0) = "サムネイルサイズ" Then
                     Main.txt_ThumbSize.Text = SplitLine(1)
                     thumbX = Int(SplitLine(1))
+                    thumbY = thumbX
                 End If
                 If SplitLine(0) = "サムネイル表示行数" Then
                     Main.cmb_ThumbR.Text = SplitLine(1)
@@ -74,6 +75,7 @@ Module LoadSave
             w.WriteLine("画像情報背景," & CStr(Main.chk_OP_InfBK.Checked))
             w.WriteLine("サムネイルサイズ," & Main.txt_ThumbSize.Text)
             thumbX = CInt(Main.txt_ThumbSize.Text)
+            thumbY = thumbX
             w.WriteLine("サムネイル表示行数," & Main.cmb_ThumbR.Text)
             thumbR = CInt(Main.cmb_ThumbR.Text)
             w.WriteLine("印刷余白," & Main.txt_PRN_ML.Text & "," & Main.txt_PRN_MT.Text & "," & Main.txt_PRN_MR.Text & "," & Main.txt_PRN_MB.Text)

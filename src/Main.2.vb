@@ -69,6 +69,9 @@ Partial Public Class Main
         pic_thumb.Height = Int(thumbY * thumbR)
         pic_thumb.Dock = DockStyle.Top
         aPD.Picture = Pic_Zoom
+        aTN.Picture = pic_thumb
+        aTN.btnBack = btn_Back
+        aTN.btnNext = btn_Next
         aPD.OpenPicFile(crntDir + "/btn/main.jpg")
         aPD.PrevWidth = MyPreWidth
         Set_WIDTH_HEIGHT()
@@ -183,5 +186,186 @@ Partial Public Class Main
 
     Private Sub btn_StopSh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_StopSh.Click
         flag_StopSh = True
+    End Sub
+
+    ''' <summary>
+    ''' Shows the picture chosen in ListPicFile (its path is the same index of ListPicBack) or in
+    ''' List_WK2 (the same index of list_Work) at the load-time zoom of the settings.
+    ''' </summary>
+    Private Sub ListPicFile_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListPicFile.SelectedIndexChanged, List_WK2.SelectedIndexChanged
+        If sender.SelectedIndex < 0 Then
+            Exit Sub
+        End If
+        aPD.ZoomTYype = ZoomType
+        If sender Is ListPicFile Then
+            aPD.OpenPicFile(ListPicBack.Items(ListPicFile.SelectedIndex))
+        Else
+            aPD.OpenPicFile(list_Work.Items(List_WK2.SelectedIndex))
+        End If
+        aPD.SetZoom()
+        aPD.SetPos()
+        Set_WIDTH_HEIGHT()
+        aPD.Refresh()
+    End Sub
+
+    'クイック倍率設定
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click, Button11.Click, Button12.Click, Button13.Click
+        If sender Is Button10 Then
+            aPD.ZoomTYype = cmb_OP_ZoomType.Items(4)
+        ElseIf sender Is Button11 Then
+            aPD.ZoomTYype = cmb_OP_ZoomType.Items(2)
+        ElseIf sender Is Button12 Then
+            aPD.ZoomTYype = cmb_OP_ZoomType.Items(1)
+        Else
+            aPD.ZoomTYype = cmb_OP_ZoomType.Items(3)
+        End If
+        aPD.SetZoom()
+        aPD.SetPos()
+        aPD.Refresh()
+    End Sub
+
+    '縮小画像を常に表示
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        Timer_P.Enabled = False
+        flag_PicINV = False
+        aPD.Refresh()
+    End Sub
+
+    'マウスが止まって数秒すると縮小画像を消す
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+        Timer_P.Enabled = True
+    End Sub
+
+    Private Sub Timer_P_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_P.Tick
+        ' Timer_P ticks every 100 ms, so the preview goes 3 seconds after the last mouse move.
+        cnt_INV += 1
+        If cnt_INV = 30 Then
+            flag_PicINV = True
+            aPD.Refresh()
+        End If
+    End Sub
+
+    '自動切り替え表示の開始・停止
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
+        Timer1.Enabled = True
+    End Sub
+
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
+        Timer1.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Chooses the next picture of the list on the shown tb_List tab, the first after the last.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Dim lst As ListBox = ListPicFile
+        If tb_List.SelectedIndex = 1 Then
+            lst = List_WK2
+        End If
+        If lst.Items.Count = 0 Then
+            Exit Sub
+        End If
+        Dim i As Integer = (lst.SelectedIndex + 1) Mod lst.Items.Count
+        lst.ClearSelected()
+        lst.SelectedIndex = i
+    End Sub
+
+    ''' <summary>
+    ''' The tabs 通常 and お気に入り: お気に入り lists the file names of list_Work; either starts the
+    ''' thumbnails at its list's first picture.
+    ''' </summary>
+    Private Sub TabPage3_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage3.Enter, TabPage4.Enter
+        If sender Is TabPage4 Then
+            List_WK2.Items.Clear()
+            For Each file As String In list_Work.Items
+                List_WK2.Items.Add(IO.Path.GetFileName(file))
+            Next
+        End If
+        aTN.FileNo = 0
+        aTN.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' The tab menu buttons show tb_Menu on their page: 基本設定, お気に入りリスト, スライドショー,
+    ''' 大きさ・形式の変更, 印刷, エラーログ.
+    ''' </summary>
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click, Button17.Click, Button18.Click, Button19.Click, Button20.Click, Button21.Click
+        tb_Menu.SelectedIndex = Array.IndexOf(New Object() {Button16, Button17, Button18, Button19, Button20, Button21}, sender)
+        tb_Menu.Visible = True
+        ' Focus raises the page's Enter, which fills its counts.
+        tb_Menu.Focus()
+    End Sub
+
+    'タブメニューを閉じる
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, Button7.Click, Button6.Click, Button5.Click, btn_PRN_CL.Click, Button1.Click
+        tb_Menu.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Adds the files selected in ListPicFile to the favourites and says so on the picture.
+    ''' </summary>
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
+        For Each i As Integer In ListPicFile.SelectedIndices
+            list_Work.Items.Add(ListPicBack.Items(i))
+        Next
+        aPD.MylistMSG(ListPicFile.SelectedIndices.Count & "件をお気に入りリストに登録しました。")
+        aPD.Refresh()
+    End Sub
+
+    'お気に入りリストの選択項目を一つ上・下へ
+    Private Sub btn_listwkUP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_listwkUP.Click, btn_listWKDW.Click
+        Dim i As Integer = list_Work.SelectedIndex
+        Dim j As Integer = i + 1
+        If sender Is btn_listwkUP Then
+            j = i - 1
+        End If
+        If i < 0 Or j < 0 Or j >= list_Work.Items.Count Then
+            Exit Sub
+        End If
+        Dim item As Object = list_Work.Items(i)
+        list_Work.Items.RemoveAt(i)
+        list_Work.Items.Insert(j, item)
+        list_Work.SelectedIndex = j
+    End Sub
+
+    Private Sub btn_listWKDL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_listWKDL.Click
+        If list_Work.SelectedIndex >= 0 Then
+            list_Work.Items.RemoveAt(list_Work.SelectedIndex)
+        End If
+    End Sub
+
+    Private Sub btn_listWKCL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_listWKCL.Click
+        list_Work.Items.Clear()
+    End Sub
+
+    Private Sub btn_ListWKSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ListWKSave.Click
+        Call Save_MyList()
+    End Sub
+
+    Private Sub btn_ListWkLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ListWkLoad.Click
+        Call Load_MyList()
+    End Sub
+
+    '設定の保存
+    Private Sub btn_SaveConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SaveConfig.Click
+        ZoomType = cmb_OP_ZoomType.Text
+        Call Save_Config()
+    End Sub
+
+    Private Sub TabPage5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage5.Enter
+        lb_SD1.Text = "：スライドショー画像枚数：" & list_Work.Items.Count & "件"
+    End Sub
+
+    'エラーログの最新行を表示
+    Private Sub TabPage8_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage8.Enter
+        list_Err.SelectedIndex = list_Err.Items.Count - 1
+    End Sub
+
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
+        list_Err.Items.Clear()
+    End Sub
+
+    Private Sub btn_End_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_End.Click
+        Me.Close()
     End Sub
 End Class

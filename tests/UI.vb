@@ -102,6 +102,11 @@ Module UI
         Return path
     End Function
 
+    ''' <summary>A private field of the program's, such as Main's aPD.</summary>
+    Function Field(o As Object, name As String) As Object
+        Return o.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+    End Function
+
     ''' <summary>Raises a control's event as a user's action would, e.g. Raise(box, "Click", args).</summary>
     Sub Raise(c As Object, name As String, e As EventArgs)
         c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
