@@ -368,4 +368,20 @@ Partial Public Class Main
     Private Sub btn_End_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_End.Click
         Me.Close()
     End Sub
+
+    '縮小画像一覧の表示・非表示（表示中はその高さだけ上の領域を広げる）
+    Private Sub btn_Tn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Tn.Click
+        pic_thumb.Visible = Not pic_thumb.Visible
+        If pic_thumb.Visible = True Then
+            SplitContainer1.SplitterDistance = 60 + pic_thumb.Height
+        Else
+            SplitContainer1.SplitterDistance = 60
+        End If
+    End Sub
+
+    'スナップショットモードの切り替え
+    Private Sub btn_Snap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Snap.Click
+        flag_Snap = Not flag_Snap
+        aPD.Refresh()
+    End Sub
 End Class

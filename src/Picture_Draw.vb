@@ -96,7 +96,7 @@ Module Picture_Draw
                 dtstr = dtstr.Replace(".", "")
                 ' The name comes from the time of day only, e.g. 13:05:42.1234567 becomes
                 ' \New1305421234567.jpg.
-                dtstr = "\New" & dtstr & ".jpg"
+                dtstr = "/New" & dtstr & ".jpg"
 
                 Dim MyG1 As System.Drawing.Graphics = Main.Pic_Cnv.CreateGraphics()
                 Dim bmp As New Bitmap(SnapX, SnapY)
@@ -113,7 +113,7 @@ Module Picture_Draw
                 ' bitmap clips everything outside SnapX×SnapY.
                 MyG1.DrawImage(Img, 0 - cpx, 0 - cpy, Img.Width * mZoom, Img.Height * mZoom)
                 'ファイルに書き出す
-                bmp.Save(crntDir & "\snapshot\" & dtstr)
+                bmp.Save(crntDir & "/snapshot/" & dtstr)
                 'Graphicsオブジェクトを解放する
                 MyG1.Dispose()
                 'Bitmapオブジェクトを解放する

@@ -118,6 +118,21 @@ Friend Module thumb
         '　サムネイルクリック処理
         '**************************************
         Private Sub pic_thumb_Click(sender As Object, e As EventArgs) Handles Picthumbnail.Click
+            ' The cell under the mouse gives the index. For example, with thumbC 5 and 120 pixel
+            ' cells, a click at 250,130 is column 2 of row 1, so mFileNo + 7.
+            mMouse = Picthumbnail.PointToClient(Cursor.Position)
+            mTNX = mMouse.X \ thumbX
+            mTNY = mMouse.Y \ thumbY
+            Dim i As Integer = mFileNo + mTNY * thumbC + mTNX
+            ' The picture is chosen in the list the strip shows, whose handler opens it.
+            Dim lst As ListBox = Main.ListPicFile
+            If Main.tb_List.SelectedIndex = 1 Then
+                lst = Main.List_WK2
+            End If
+            If mTNX < thumbC And i < lst.Items.Count Then
+                lst.ClearSelected()
+                lst.SelectedIndex = i
+            End If
         End Sub
 
         Public Sub Set_THUMB_WIDTH_HEIGHT()
