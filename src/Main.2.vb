@@ -85,7 +85,9 @@ Partial Public Class Main
         ' 610 x 400 pixels, whatever the screen size.
         tb_Menu.Parent = Pic_Zoom
         tb_Menu.Location = New Point(0, 0)
-        tb_Menu.Size = New Size(610, 400)
+        ' The designer's 7 x 13 font scale is 1 on Windows; where the form's font measures larger
+        ' (Mono), the pages' controls grow and the menu grows with them.
+        tb_Menu.Size = New Size(610 * AutoScaleDimensions.Width / 7, 400 * AutoScaleDimensions.Height / 13)
         Pic_Cnv.Parent = TabPage3
         Pic_Cnv.Visible = True
     End Sub
@@ -383,5 +385,27 @@ Partial Public Class Main
     Private Sub btn_Snap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Snap.Click
         flag_Snap = Not flag_Snap
         aPD.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' Starts the slide show of the favourites from the first picture, full screen without border
+    ''' (SlideEnd restores the window). Timer_S moves on every cmb_SDtime seconds; 0 means clicks
+    ''' only.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+        Me.Size = Screen.PrimaryScreen.Bounds.Size
+        Pic_SlideShow.Size = Me.ClientSize
+        If Val(cmb_SDtime.Text) > 0 Then
+            Timer_S.Interval = Val(cmb_SDtime.Text) * 1000
+            Timer_S.Enabled = True
+        End If
+        play_NO = 0
+        aSD.CTRL_Slide()
+    End Sub
+
+    Private Sub Timer_S_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_S.Tick
+        play_NO += 1
+        aSD.CTRL_Slide()
     End Sub
 End Class

@@ -10,6 +10,7 @@ Public Class MenuTests
                        opens(i).PerformClick()
                        Assert.True(f.tb_Menu.Visible)
                        Assert.Same(pages(i), f.tb_Menu.SelectedTab)
+                       Assert.InRange(closes(i).Bottom, 0, pages(i).ClientSize.Height)
                        closes(i).PerformClick()
                        Assert.False(f.tb_Menu.Visible)
                    Next
