@@ -55,7 +55,7 @@ Public Class PicCNV
             crntDir = crntDir.Replace("/", "")
             crntDir = crntDir.Replace(":", "")
             crntDir = crntDir.Replace(".", "")
-            crntDir = e & "\New" & crntDir
+            crntDir = e & "/New" & crntDir
             IO.Directory.CreateDirectory(crntDir)
 
             For Each file As String In My.Forms.Main.list_Work.Items
@@ -68,19 +68,19 @@ Public Class PicCNV
                 g.Dispose()
                 ' Unchecked keeps the source file name and extension.
                 If My.Forms.Main.chk_CVwith.Checked = False Then
-                    saveBMP.Save(crntDir & "\" & IO.Path.GetFileName(file))
+                    saveBMP.Save(crntDir & "/" & IO.Path.GetFileName(file))
                 Else
                     ' If no format option is checked, this file is not saved.
                     If My.Forms.Main.op_CVjpg.Checked = True Then
-                        saveBMP.Save(crntDir & "\" & IO.Path.GetFileNameWithoutExtension(file) & ".jpg", Imaging.ImageFormat.Jpeg)
+                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".jpg", Imaging.ImageFormat.Jpeg)
                     ElseIf My.Forms.Main.op_CVbmp.Checked = True Then
-                        saveBMP.Save(crntDir & "\" & IO.Path.GetFileNameWithoutExtension(file) & ".bmp", Imaging.ImageFormat.Bmp)
+                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".bmp", Imaging.ImageFormat.Bmp)
                     ElseIf My.Forms.Main.op_CVpng.Checked = True Then
-                        saveBMP.Save(crntDir & "\" & IO.Path.GetFileNameWithoutExtension(file) & ".png", Imaging.ImageFormat.Png)
+                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".png", Imaging.ImageFormat.Png)
                     ElseIf My.Forms.Main.op_CVgif.Checked = True Then
-                        saveBMP.Save(crntDir & "\" & IO.Path.GetFileNameWithoutExtension(file) & ".gif", Imaging.ImageFormat.Gif)
+                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".gif", Imaging.ImageFormat.Gif)
                     ElseIf My.Forms.Main.op_CVtiff.Checked = True Then
-                        saveBMP.Save(crntDir & "\" & IO.Path.GetFileNameWithoutExtension(file) & ".tiff", Imaging.ImageFormat.Tiff)
+                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".tiff", Imaging.ImageFormat.Tiff)
                     End If
                 End If
                 saveBMP.Dispose()

@@ -408,4 +408,23 @@ Partial Public Class Main
         play_NO += 1
         aSD.CTRL_Slide()
     End Sub
+
+    ''' <summary>
+    ''' The 画像変換 page enables the options of what is checked: the formats with ファイル形式の変更,
+    ''' the sizes with 大きさの変更, the percent or the width, and the height only when the aspect is
+    ''' not kept.
+    ''' </summary>
+    Private Sub chk_CVwith_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_CVwith.CheckedChanged, chk_CVsize.CheckedChanged, op_CVp.CheckedChanged, op_CVd.CheckedChanged, chk_CVwh.CheckedChanged
+        GroupBox6.Enabled = chk_CVwith.Checked
+        GroupBox7.Enabled = chk_CVsize.Checked
+        txt_CVp.Enabled = op_CVp.Checked
+        txt_CVw.Enabled = op_CVd.Checked
+        chk_CVwh.Enabled = op_CVd.Checked
+        txt_CVh.Enabled = op_CVd.Checked And Not chk_CVwh.Checked
+    End Sub
+
+    '大きさ・形式の変更（画像フォルダに New… フォルダを作る）
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        aCV.Save_Convert(FldPath)
+    End Sub
 End Class
