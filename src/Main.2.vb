@@ -427,4 +427,34 @@ Partial Public Class Main
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         aCV.Save_Convert(FldPath)
     End Sub
+
+    '印刷タイプ：通常は大きさ、アルバムは表示数を選ぶ
+    Private Sub op_PRN_T1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles op_PRN_T1.CheckedChanged
+        gp_PRN_size.Enabled = op_PRN_T1.Checked
+        gp_PRN_BUN.Enabled = op_PRN_T2.Checked
+    End Sub
+
+    '用紙リスト：既定のプリンタの用紙（一度だけ）
+    Private Sub cmb_Psize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_Psize.Click
+        If cmb_Psize.Items.Count = 0 Then
+            cmb_Psize.DisplayMember = "PaperName"
+            For Each ps As Printing.PaperSize In New Printing.PrinterSettings().PaperSizes
+                cmb_Psize.Items.Add(ps)
+            Next
+        End If
+    End Sub
+
+    Private Sub TabPage7_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage7.Enter
+        lb_PRN_pn.Text = "印刷画像枚数：" & list_Work.Items.Count & "件"
+    End Sub
+
+    'プレビュー
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        Print_Go("PREVIEW")
+    End Sub
+
+    '印刷
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        Print_Go("PRINT")
+    End Sub
 End Class
