@@ -50,4 +50,24 @@ Public Class StartTests
                    Assert.StartsWith("処理：ファイル検索", f.list_Err.Items(0))
                End Sub)
     End Sub
+
+    <Fact>
+    Sub Stop_button_ends_the_listing()
+        UI.Run(Sub()
+                   Dim f = UI.Start()
+                   FldPath = UI.NewFolder()
+                   For i = 1 To 3000
+                       IO.File.WriteAllBytes(FldPath & "/p" & i.ToString("0000") & ".jpg", {})
+                   Next
+                   Dim clicker As New Windows.Forms.Timer() With {.Interval = 1}
+                   AddHandler clicker.Tick, Sub()
+                                                clicker.Stop()
+                                                f.btn_StopSh.PerformClick()
+                                            End Sub
+                   clicker.Start()
+                   f.btn_Search.PerformClick()
+                   Assert.InRange(f.ListPicFile.Items.Count, 0, 2999)
+                   Assert.False(f.btn_StopSh.Visible)
+               End Sub)
+    End Sub
 End Class
