@@ -28,6 +28,8 @@ Module Print_img
         ' を引くことにより、プリンタにより異なる印刷不可領域の幅・高さが求められる
 
         If Main.op_PRN_T1.Checked = True Then
+            ' One image per page; cnt_img advances by one per page.
+            Img = Bitmap.FromFile(Main.list_Work.Items.Item(cnt_img))
             Dim tmpy As Integer
             Dim tmpx As Integer
             tmpx = 0
@@ -57,8 +59,6 @@ Module Print_img
                 tmpx = 0
                 tmpy = 0
             End If
-            ' One image per page; cnt_img advances by one per page.
-            Img = Bitmap.FromFile(Main.list_Work.Items.Item(cnt_img))
             e.Graphics.DrawImage(Img, e.MarginBounds.Left + tmpx, _
                             e.MarginBounds.Top + tmpy, x2, y2)
             cnt_img += 1

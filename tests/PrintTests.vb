@@ -32,14 +32,38 @@ Public Class PrintTests
             If Shell("lpstat", "-o") = "" Then Exit For
             Threading.Thread.Sleep(500)
         Next
-        Return IO.Directory.GetFiles(Out).OrderBy(Function(p) CInt(Text.RegularExpressions.Regex.Match(p, "job_(\d+)").Groups(1).Value)).Select(Function(p) Shell("pdfinfo", p)).ToArray()
+        Return Jobs().Select(Function(p) Shell("pdfinfo", p)).ToArray()
+    End Function
+
+    ''' <summary>The PDFs of the queue, in job order.</summary>
+    Private Function Jobs() As String()
+        Return IO.Directory.GetFiles(Out).OrderBy(Function(p) CInt(Text.RegularExpressions.Regex.Match(p, "job_(\d+)").Groups(1).Value)).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' The size of the picture on a PDF's first page, drawn at 100 dpi: one pixel a hundredth of an
+    ''' inch, the unit that printing draws in.
+    ''' </summary>
+    Private Function Drawn(pdf As String) As Size
+        Dim png = IO.Path.GetTempFileName()
+        Shell("pdftocairo", "-r 100 -png -singlefile """ & pdf & """ " & png)
+        Dim r As Rectangle = Nothing
+        Using b As New Bitmap(png & ".png")
+            For y = 0 To b.Height - 1
+                For x = 0 To b.Width - 1
+                    If b.GetPixel(x, y).R < 128 Then r = If(r.IsEmpty, New Rectangle(x, y, 1, 1), Rectangle.Union(r, New Rectangle(x, y, 1, 1)))
+                Next
+            Next
+        End Using
+        Return r.Size
     End Function
 
     <Fact>
-    Sub Normal_printing_gives_one_job_of_one_page_a_picture()
+    Sub Normal_printing_gives_each_picture_a_page_at_its_own_size()
         Dim pdfs = Print(Sub(f) f.op_PRN_S1.Checked = True)
         Assert.Equal(3, pdfs.Length)
         Assert.All(pdfs, Sub(p) Assert.Matches("Pages:\s+1\n", p))
+        Assert.Equal({New Size(300, 200), New Size(200, 300), New Size(100, 100)}, Jobs().Select(AddressOf Drawn))
     End Sub
 
     <Fact>
