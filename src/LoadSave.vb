@@ -129,7 +129,7 @@ Module LoadSave
         End If
 
 
-        Main.SaveFileDialog1.Filter = "お気に入りファイル(*.txt)|*.txt"
+        Main.OpenFileDialog1.Filter = "お気に入りファイル(*.txt)|*.txt"
         Dim dlgResult As DialogResult = Main.OpenFileDialog1.ShowDialog
         If dlgResult = Windows.Forms.DialogResult.OK Then
             Dim fname As String = Main.OpenFileDialog1.FileName

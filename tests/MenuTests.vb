@@ -76,6 +76,7 @@ Public Class MenuTests
                    UI.Answer(UI.Press(DialogResult.Yes), UI.TypeFile(f.OpenFileDialog1, file))
                    f.btn_ListWkLoad.PerformClick()
                    Assert.Equal({"/p/a.jpg", "/p/b.jpg"}, f.list_Work.Items.Cast(Of String)())
+                   Assert.Equal("お気に入りファイル(*.txt)|*.txt", f.OpenFileDialog1.Filter)
                End Sub)
     End Sub
 
