@@ -100,6 +100,7 @@ Module Picture_Draw
 
                 Dim MyG1 As System.Drawing.Graphics = Main.Pic_Cnv.CreateGraphics()
                 Dim bmp As New Bitmap(SnapX, SnapY)
+                MyG1.Dispose()
                 MyG1 = Graphics.FromImage(bmp)
 
                 ' The cursor offset inside the preview is scaled to zoomed-image pixels, then half
@@ -260,9 +261,9 @@ Module Picture_Draw
             ElseIf mZType = "画面高に合わせる" Then
                 Me.mZoom = CSng(Me.picBox.Height / Img.Height)
             ElseIf mZType = "画面内で最大にする" Then
-                ' Fits the side with less spare room. A 1000×500 image in an 800×600 view has
-                ' spare -200 against 100, so it fits the width at 0.8.
-                If Me.picBox.Width - Img.Width > Me.picBox.Height - Img.Height Then
+                ' Fits the side with the smaller ratio, so the whole image fits. A 1000×500 image in
+                ' an 800×600 view has 0.8 against 1.2, so it fits the width at 0.8.
+                If Me.picBox.Width / Img.Width > Me.picBox.Height / Img.Height Then
                     Me.mZoom = CSng(Me.picBox.Height / Img.Height)
                 Else
                     Me.mZoom = CSng(Me.picBox.Width / Img.Width)
@@ -286,11 +287,19 @@ Module Picture_Draw
                         sender, _
                         System.IO.FileMode.Open, _
                         System.IO.FileAccess.Read)
-                Main.Pic_Back.Refresh()
-                Main.Pic_Back.Image = System.Drawing.Image.FromStream(fs)
+                ' The background keeps its own copy in memory, so the file can close at once.
+                Dim ms As New System.IO.MemoryStream()
+                fs.CopyTo(ms)
                 fs.Close()
+                Main.Pic_Back.Refresh()
+                ' The previous background and picture are released once the new ones are loaded.
+                Dim back As Image = Main.Pic_Back.Image
+                Main.Pic_Back.Image = System.Drawing.Image.FromStream(ms)
+                If back IsNot Nothing Then back.Dispose()
 
+                Dim prev As Image = Img
                 Img = Bitmap.FromFile(sender)
+                If prev IsNot Nothing Then prev.Dispose()
 
                 fs.Dispose()
                 SetPos()

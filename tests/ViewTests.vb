@@ -47,6 +47,13 @@ Public Class ViewTests
                    f.ListPicFile.SelectedIndex = 1
                    f.Button13.PerformClick()
                    Assert.Equal(CSng(Math.Round(h / 1200, 2)), Zoom(f))
+                   ' Larger than the view both ways, with less spare width in pixels but less room in
+                   ' ratio by the height: the height sets the zoom, so the whole picture shows.
+                   UI.Picture(FldPath & "/c.jpg", 2 * w, 2 * h + 100)
+                   f.btn_Search.PerformClick()
+                   f.ListPicFile.SelectedIndex = 2
+                   f.Button13.PerformClick()
+                   Assert.Equal(CSng(Math.Round(h / (2 * h + 100), 2)), Zoom(f))
                End Sub)
     End Sub
 
