@@ -107,10 +107,10 @@ Friend Module Slideshows
         '==========================
         Private Sub SetZOOM()
             ' 倍率設定
-            If picSlideShow.Width - Img.Width > picSlideShow.Height - Img.Height Then
-                ' When the box has more spare width than spare height, the height sets the scale.
-                ' For example, a 1920x1080 box and an 800x600 image give 1120 against 480, so the
-                ' zoom is 1080/600 = 1.8 and the picture is drawn at 1440x1080.
+            If picSlideShow.Width / Img.Width > picSlideShow.Height / Img.Height Then
+                ' When the box is wider than the picture in ratio, the height sets the scale. For
+                ' example, a 1920x1080 box and an 800x600 image give 2.4 against 1.8, so the zoom is
+                ' 1080/600 = 1.8 and the picture is drawn at 1440x1080.
                 mZoom = picSlideShow.Height / Img.Height
             Else
                 mZoom = picSlideShow.Width / Img.Width
@@ -131,11 +131,19 @@ Friend Module Slideshows
         Public Sub OpenPicFile(sender As String)
             Try
                 Dim fs As FileStream = New FileStream(sender, FileMode.Open, FileAccess.Read)
+                ' The background keeps its own copy in memory, so the file can close at once.
+                Dim ms As New MemoryStream()
+                fs.CopyTo(ms)
+                fs.Close()
                 ' 背景画像を一旦ロード
                 Main.Pic_Back.Refresh()
-                Main.Pic_Back.Image = Image.FromStream(fs)
-                fs.Close()
+                ' The previous background and slide are released once the new ones are loaded.
+                Dim back As Image = Main.Pic_Back.Image
+                Main.Pic_Back.Image = Image.FromStream(ms)
+                If back IsNot Nothing Then back.Dispose()
+                Dim prev As Image = Img
                 Img = Image.FromFile(sender)
+                If prev IsNot Nothing Then prev.Dispose()
                 fs.Dispose()
             Catch ex As Exception
                 ' Errors are only logged, and Img keeps the previous picture when loading fails.

@@ -20,10 +20,16 @@ Public Class SlideTests
                    Assert.True(f.Pic_SlideShow.Visible)
                    Assert.Equal(f.ClientSize, f.Pic_SlideShow.Size)
                    Assert.Equal(30, Img.Width)
+                   ' 30 x 20 fills the screen's width and keeps its sides.
+                   Assert.Equal(CSng(f.Pic_SlideShow.Width / 30), UI.Field(UI.Field(f, "aSD"), "mZoom"))
                    Assert.True(f.Timer_S.Enabled)
                    Assert.Equal(2000, f.Timer_S.Interval)
+                   Dim slide = Img, back = f.Pic_Back.Image
                    UI.Raise(f.Timer_S, "Tick", EventArgs.Empty)
                    Assert.Equal(40, Img.Width)
+                   ' The previous slide and background are released.
+                   Assert.Throws(Of ArgumentException)(Function() slide.Width)
+                   Assert.Throws(Of ArgumentException)(Function() back.Width)
                    UI.Raise(f.Timer_S, "Tick", EventArgs.Empty)
                    Assert.False(f.Pic_SlideShow.Visible)
                    Assert.False(f.Timer_S.Enabled)
