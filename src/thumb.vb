@@ -94,18 +94,32 @@ Friend Module thumb
                     c = c + 1
                 End If
                 If Main.tb_List.SelectedIndex = 0 Then
-                    ImgTN = Image.FromFile(Main.ListPicBack.Items(i))
-                    Set_THUMB_WIDTH_HEIGHT()
-                    e.Graphics.DrawImage(ImgTN, c * thumbX, r * thumbY, mThumbX, mThumbY)
+                    ' An empty list, or a page past its end, stops before reading an item.
+                    If i >= Main.ListPicBack.Items.Count Then Exit For
+                    Try
+                        ImgTN = Image.FromFile(Main.ListPicBack.Items(i))
+                        Set_THUMB_WIDTH_HEIGHT()
+                        e.Graphics.DrawImage(ImgTN, c * thumbX, r * thumbY, mThumbX, mThumbY)
+                        ImgTN.Dispose()
+                    Catch ex As Exception
+                        ' A file that is not a picture leaves its cell empty.
+                        Main.list_Err.Items.Add("処理：サムネイル" & ex.ToString)
+                    End Try
                     ' Stopping at the last item keeps a short last page from reading past the end
                     ' of the list.
                     If i = Main.ListPicBack.Items.Count - 1 Then
                         Exit For
                     End If
                 ElseIf Main.tb_List.SelectedIndex = 1 Then
-                    ImgTN = Image.FromFile(Main.list_Work.Items(i))
-                    Set_THUMB_WIDTH_HEIGHT()
-                    e.Graphics.DrawImage(ImgTN, c * thumbX, r * thumbY, mThumbX, mThumbY)
+                    If i >= Main.list_Work.Items.Count Then Exit For
+                    Try
+                        ImgTN = Image.FromFile(Main.list_Work.Items(i))
+                        Set_THUMB_WIDTH_HEIGHT()
+                        e.Graphics.DrawImage(ImgTN, c * thumbX, r * thumbY, mThumbX, mThumbY)
+                        ImgTN.Dispose()
+                    Catch ex As Exception
+                        Main.list_Err.Items.Add("処理：サムネイル" & ex.ToString)
+                    End Try
                     If i = Main.list_Work.Items.Count - 1 Then
                         Exit For
                     End If

@@ -9,6 +9,10 @@ Public Class ThumbTests
     Sub Thumbnails_page_and_a_click_opens_that_picture()
         UI.Run(Sub()
                    Dim f = UI.Start()
+                   ' An empty list gives an empty strip.
+                   f.btn_Tn.PerformClick()
+                   Application.DoEvents()
+                   f.btn_Tn.PerformClick()
                    FldPath = UI.NewFolder()
                    For i = 0 To 24
                        UI.Picture(FldPath & "/p" & i.ToString("00") & ".jpg", 40 + i, 30)
@@ -45,8 +49,12 @@ Public Class ThumbTests
 
                    f.list_Work.Items.Add(FldPath & "/p03.jpg")
                    f.list_Work.Items.Add(FldPath & "/p07.jpg")
+                   f.list_Work.Items.Add(FldPath & "/gone.jpg")
                    f.tb_List.Focus()
                    f.tb_List.SelectedIndex = 1
+                   ' A file that is gone is logged, and each drawn thumbnail is released.
+                   Assert.StartsWith("処理：サムネイル", f.list_Err.Items(0))
+                   Assert.Throws(Of ArgumentException)(Function() ImgTN.Width)
                    Assert.Equal(0, aTN.FileNo)
                    ClickCell(f, 1)
                    Assert.Equal(1, f.List_WK2.SelectedIndex)
