@@ -43,8 +43,8 @@ Public Class PicCNV
     End Sub
 
     Sub Save_Convert(ByVal e As String)
-        ' An exception on any file ends the loop and skips the remaining files. The completion
-        ' message below is still shown.
+        ' An exception on a file is logged and the remaining files are still converted. The
+        ' completion message below is shown either way and points to the log.
         Try
             Dim crntTime As DateTime
             Dim crntDir As String
@@ -59,33 +59,41 @@ Public Class PicCNV
             IO.Directory.CreateDirectory(crntDir)
 
             For Each file As String In My.Forms.Main.list_Work.Items
-                Img = Image.FromFile(file)
-                Picture = My.Forms.Main.Pic_Cnv
-                ImgScaleXY()
-                Dim saveBMP As New Bitmap(ImgX, ImgY)
-                Dim g As Graphics = Graphics.FromImage(saveBMP)
-                DrawPic_ChageScale(g)
-                g.Dispose()
-                ' Unchecked keeps the source file name and extension.
-                If My.Forms.Main.chk_CVwith.Checked = False Then
-                    saveBMP.Save(crntDir & "/" & IO.Path.GetFileName(file))
-                Else
-                    ' If no format option is checked, this file is not saved.
-                    If My.Forms.Main.op_CVjpg.Checked = True Then
-                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".jpg", Imaging.ImageFormat.Jpeg)
-                    ElseIf My.Forms.Main.op_CVbmp.Checked = True Then
-                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".bmp", Imaging.ImageFormat.Bmp)
-                    ElseIf My.Forms.Main.op_CVpng.Checked = True Then
-                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".png", Imaging.ImageFormat.Png)
-                    ElseIf My.Forms.Main.op_CVgif.Checked = True Then
-                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".gif", Imaging.ImageFormat.Gif)
-                    ElseIf My.Forms.Main.op_CVtiff.Checked = True Then
-                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".tiff", Imaging.ImageFormat.Tiff)
+                Try
+                    Dim prev As Image = Img
+                    Img = Image.FromFile(file)
+                    ' The previous source is released once the next one is loaded.
+                    If prev IsNot Nothing Then prev.Dispose()
+                    Picture = My.Forms.Main.Pic_Cnv
+                    ImgScaleXY()
+                    Dim saveBMP As New Bitmap(ImgX, ImgY)
+                    Dim g As Graphics = Graphics.FromImage(saveBMP)
+                    DrawPic_ChageScale(g)
+                    g.Dispose()
+                    ' Unchecked keeps the source file name and extension.
+                    If My.Forms.Main.chk_CVwith.Checked = False Then
+                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileName(file))
+                    Else
+                        ' If no format option is checked, this file is not saved.
+                        If My.Forms.Main.op_CVjpg.Checked = True Then
+                            saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".jpg", Imaging.ImageFormat.Jpeg)
+                        ElseIf My.Forms.Main.op_CVbmp.Checked = True Then
+                            saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".bmp", Imaging.ImageFormat.Bmp)
+                        ElseIf My.Forms.Main.op_CVpng.Checked = True Then
+                            saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".png", Imaging.ImageFormat.Png)
+                        ElseIf My.Forms.Main.op_CVgif.Checked = True Then
+                            saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".gif", Imaging.ImageFormat.Gif)
+                        ElseIf My.Forms.Main.op_CVtiff.Checked = True Then
+                            saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".tiff", Imaging.ImageFormat.Tiff)
+                        End If
                     End If
-                End If
-                saveBMP.Dispose()
+                    saveBMP.Dispose()
+                Catch ex As Exception
+                    My.Forms.Main.list_Err.Items.Add("処理：画像変換" & ex.ToString)
+                End Try
             Next
         Catch ex As Exception
+            My.Forms.Main.list_Err.Items.Add("処理：画像変換" & ex.ToString)
         End Try
         MessageBox.Show("処理が完了しました。ログボックスを開きエラーがないか確認してください。")
     End Sub

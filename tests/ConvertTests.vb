@@ -44,6 +44,17 @@ Public Class ConvertTests
     End Sub
 
     <Fact>
+    Sub A_picture_that_fails_is_logged_and_the_others_are_converted()
+        Dim main As Main = Nothing
+        Dim files = Convert(Sub(f)
+                                main = f
+                                f.list_Work.Items.Insert(0, FldPath & "/gone.jpg")
+                            End Sub)
+        Assert.Equal({"a.jpg", "b.jpg"}, files.Select(Function(p) IO.Path.GetFileName(p)))
+        Assert.StartsWith("処理：画像変換", main.list_Err.Items(0))
+    End Sub
+
+    <Fact>
     Sub Kept_size_to_tiff()
         Dim files = Convert(Sub(f)
                                 f.chk_CVwith.Checked = True
