@@ -6,6 +6,8 @@ Module Print_img
     Dim cnt_PP, cnt_Loop As Integer
     Private Sub pd_PrintPage(ByVal sender As System.Object, _
         ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        ' A local Img, so that printing leaves the viewer's picture as it is.
+        Dim Img As Image
 
         ' 印刷範囲（マージンを設定した相対座標）の左上 X と Y 座標の計算
         Dim X As Integer = e.MarginBounds.Left
@@ -29,7 +31,14 @@ Module Print_img
 
         If Main.op_PRN_T1.Checked = True Then
             ' One image per page; cnt_img advances by one per page.
-            Img = Bitmap.FromFile(Main.list_Work.Items.Item(cnt_img))
+            Try
+                Img = Bitmap.FromFile(Main.list_Work.Items.Item(cnt_img))
+            Catch ex As Exception
+                ' A file that is not a picture, or is gone, gives a blank page.
+                Main.list_Err.Items.Add("処理：印刷" & ex.ToString)
+                cnt_img += 1
+                Exit Sub
+            End Try
             Dim tmpy As Integer
             Dim tmpx As Integer
             tmpx = 0
@@ -40,7 +49,7 @@ Module Print_img
                 y2 = CInt(Img.Height)
             ElseIf Main.op_PRN_S2.Checked = True Then
                 ' Scales to the limiting side, keeping the aspect ratio.
-                If Width - Img.Width > Height - Img.Height Then
+                If Width / Img.Width > Height / Img.Height Then
                     y2 = Img.Height * (Height / Img.Height)
                     x2 = Img.Width * (Height / Img.Height)
                 Else
@@ -61,6 +70,7 @@ Module Print_img
             End If
             e.Graphics.DrawImage(Img, e.MarginBounds.Left + tmpx, _
                             e.MarginBounds.Top + tmpy, x2, y2)
+            Img.Dispose()
             cnt_img += 1
         Else
             Dim drx, dry As Single
@@ -86,11 +96,21 @@ Module Print_img
                 If cnt_img = Main.list_Work.Items.Count Then
                     Exit For
                 Else
-                    Img = Bitmap.FromFile(Main.list_Work.Items.Item(cnt_img))
+                    Try
+                        Img = Bitmap.FromFile(Main.list_Work.Items.Item(cnt_img))
+                    Catch ex As Exception
+                        ' Such a file leaves its cell empty.
+                        Main.list_Err.Items.Add("処理：印刷" & ex.ToString)
+                        cnt_img += 1
+                        Continue For
+                    End Try
                     If tmpy - Img.Width > tmpx - Img.Height Then
                         h2 = Img.Height * (tmpx / Img.Height)
                         w2 = Img.Width * (tmpx / Img.Height)
-                        If h2 > tmpx Then
+                        ' Fits the cell height first, and refits by width if that is too wide.
+                        If w2 > tmpy Then
+                            h2 = Img.Height * (tmpy / Img.Width)
+                            w2 = Img.Width * (tmpy / Img.Width)
                         End If
                     Else
                         ' Fits the cell width first, and refits by height if that is too tall.
@@ -116,6 +136,7 @@ Module Print_img
                     Y = Int(cnt_v / Main.cmb_PRN_Y.Text) * tmpx + Int(cnt_v / Main.cmb_PRN_Y.Text) * spy + dry
                     e.Graphics.DrawImage(Img, e.MarginBounds.Left + X, _
                                      e.MarginBounds.Top + Y, w2, h2)
+                    Img.Dispose()
                     cnt_img += 1
                 End If
 
@@ -165,6 +186,7 @@ Module Print_img
             'ダイアログを表示する
             ppd.ShowDialog()
             ppd.Close()
+            ppd.Dispose()
 
         End If
 

@@ -27,6 +27,8 @@ Public Class PrintTests
                    Assert.Equal("印刷画像枚数：3件", f.lb_PRN_pn.Text)
                    setup(f)
                    f.Button9.PerformClick()
+                   ' The viewer keeps its start picture.
+                   Assert.Equal(New Size(640, 480), Img.Size)
                End Sub)
         For i = 1 To 120
             If Shell("lpstat", "-o") = "" Then Exit For
@@ -47,15 +49,20 @@ Public Class PrintTests
     Private Function Drawn(pdf As String) As Size
         Dim png = IO.Path.GetTempFileName()
         Shell("pdftocairo", "-r 100 -png -singlefile """ & pdf & """ " & png)
-        Dim r As Rectangle = Nothing
         Using b As New Bitmap(png & ".png")
-            For y = 0 To b.Height - 1
-                For x = 0 To b.Width - 1
-                    If b.GetPixel(x, y).R < 128 Then r = If(r.IsEmpty, New Rectangle(x, y, 1, 1), Rectangle.Union(r, New Rectangle(x, y, 1, 1)))
-                Next
-            Next
+            Return Bounds(b).Size
         End Using
-        Return r.Size
+    End Function
+
+    ''' <summary>The box around the dark pixels of a page.</summary>
+    Private Function Bounds(b As Bitmap) As Rectangle
+        Dim r As Rectangle = Nothing
+        For y = 0 To b.Height - 1
+            For x = 0 To b.Width - 1
+                If b.GetPixel(x, y).R < 128 Then r = If(r.IsEmpty, New Rectangle(x, y, 1, 1), Rectangle.Union(r, New Rectangle(x, y, 1, 1)))
+            Next
+        Next
+        Return r
     End Function
 
     <Fact>
@@ -74,7 +81,36 @@ Public Class PrintTests
                              f.cmb_PRN_Y.SelectedIndex = 1
                          End Sub)
         Assert.Equal(2, pdfs.Length)
-        Assert.Equal(Img.Size, New Size(100, 100))
+    End Sub
+
+    <Fact>
+    Sub Fit_to_page_keeps_each_picture_inside_the_margins()
+        ' A4 is 727 x 1069 inside the margins, so the tall picture is fitted by its height.
+        Print(Sub(f) Assert.True(f.op_PRN_S2.Checked))
+        Assert.Equal({New Size(727, 484), New Size(712, 1069), New Size(727, 727)}, Jobs().Select(AddressOf Drawn))
+    End Sub
+
+    <Fact>
+    Sub Album_cell_refits_a_wide_picture_by_its_width()
+        ' One column of two rows gives 727 x 529 cells: the 300 x 200 picture fits the height
+        ' first, which is too wide for the cell.
+        Print(Sub(f)
+                  f.op_PRN_T2.Checked = True
+                  f.cmb_PRN_T.SelectedIndex = 1
+              End Sub)
+        Assert.Equal(727, Drawn(Jobs()(0)).Width)
+    End Sub
+
+    <Fact>
+    Sub A_missing_picture_is_logged_and_leaves_its_page_blank()
+        Dim main As Main = Nothing
+        Dim pdfs = Print(Sub(f)
+                             main = f
+                             f.list_Work.Items.Insert(1, "/nonexistent/gone.jpg")
+                         End Sub)
+        Assert.Equal(4, pdfs.Length)
+        Assert.Equal(Size.Empty, Drawn(Jobs()(1)))
+        Assert.StartsWith("処理：印刷", main.list_Err.Items(0))
     End Sub
 
     <Fact>
@@ -98,18 +134,22 @@ Public Class PrintTests
                    f.list_Work.Items.Add(UI.Picture(dir & "/a.jpg", 30, 20))
                    f.list_Work.Items.Add(UI.Picture(dir & "/b.jpg", 40, 20))
                    f.Button20.PerformClick()
-                   Dim drawn = 0
+                   Dim pages As Printing.PreviewPageInfo() = Nothing
+                   Dim drawn As Rectangle
                    UI.Answer(Sub(d)
                                  For i = 1 To 100
-                                     If Img.Width <> 640 Then Exit For
+                                     pages = UI.Field(CType(d, PrintPreviewDialog).PrintPreviewControl, "page_infos")
+                                     If pages IsNot Nothing Then Exit For
                                      Application.DoEvents()
                                      Threading.Thread.Sleep(50)
                                  Next
-                                 drawn = Img.Width
+                                 drawn = Bounds(pages.Single().Image)
                                  d.DialogResult = DialogResult.OK
                              End Sub)
                    f.Button8.PerformClick()
-                   Assert.Equal(30, drawn)
+                   ' The first picture's 3 : 2, not the second's 2 : 1; the viewer keeps its picture.
+                   Assert.Equal(1.5, drawn.Width / drawn.Height, 1)
+                   Assert.Equal(New Size(640, 480), Img.Size)
                End Sub)
     End Sub
 End Class
