@@ -65,7 +65,8 @@ Module LoadSave
         Dim fname As String
         fname = crntDir + "\環境.ini"
         Try
-            Dim w As New System.IO.StreamWriter(fname, False, System.Text.Encoding.Default)
+            ' The lines are gathered first, so a value that is not a number leaves the file as is.
+            Dim w As New System.IO.StringWriter()
             ' The folder is written from the text box, while loading sets FldPath.
             w.WriteLine("ピクチャフォルダ," & Main.txt_OP_FoldaName.Text)
             w.WriteLine("読込み時倍率," & ZoomType)
@@ -79,6 +80,7 @@ Module LoadSave
             w.WriteLine("サムネイル表示行数," & Main.cmb_ThumbR.Text)
             thumbR = CInt(Main.cmb_ThumbR.Text)
             w.WriteLine("印刷余白," & Main.txt_PRN_ML.Text & "," & Main.txt_PRN_MT.Text & "," & Main.txt_PRN_MR.Text & "," & Main.txt_PRN_MB.Text)
+            System.IO.File.WriteAllText(fname, w.ToString(), System.Text.Encoding.Default)
             w.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "エラー")

@@ -88,6 +88,12 @@ Public Class MenuTests
             UI.Run(Sub()
                        Dim f = UI.Start()
                        f.Button16.PerformClick()
+                       ' A size that is not a number is reported and leaves the file as it was.
+                       f.txt_ThumbSize.Text = "大"
+                       UI.Answer(UI.Press(DialogResult.OK))
+                       f.btn_SaveConfig.PerformClick()
+                       Assert.StartsWith("処理：セーブエラー", f.list_Err.Items(0))
+                       Assert.Equal(before, IO.File.ReadAllBytes(ini))
                        f.cmb_OP_ZoomType.SelectedIndex = 4
                        f.cmb_OP_PlayTime.Text = "7"
                        f.txt_ThumbSize.Text = "90"
