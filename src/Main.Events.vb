@@ -198,7 +198,7 @@ Partial Public Class Main
         If sender.SelectedIndex < 0 Then
             Exit Sub
         End If
-        aPD.ZoomTYype = ZoomType
+        aPD.ZoomType = ZoomType
         If sender Is ListPicFile Then
             aPD.OpenPicFile(ListPicBack.Items(ListPicFile.SelectedIndex))
         Else
@@ -213,13 +213,13 @@ Partial Public Class Main
     'クイック倍率設定
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click, Button11.Click, Button12.Click, Button13.Click
         If sender Is Button10 Then
-            aPD.ZoomTYype = cmb_OP_ZoomType.Items(4)
+            aPD.ZoomType = cmb_OP_ZoomType.Items(4)
         ElseIf sender Is Button11 Then
-            aPD.ZoomTYype = cmb_OP_ZoomType.Items(2)
+            aPD.ZoomType = cmb_OP_ZoomType.Items(2)
         ElseIf sender Is Button12 Then
-            aPD.ZoomTYype = cmb_OP_ZoomType.Items(1)
+            aPD.ZoomType = cmb_OP_ZoomType.Items(1)
         Else
-            aPD.ZoomTYype = cmb_OP_ZoomType.Items(3)
+            aPD.ZoomType = cmb_OP_ZoomType.Items(3)
         End If
         aPD.SetZoom()
         aPD.SetPos()

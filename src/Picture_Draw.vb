@@ -14,7 +14,7 @@ Module Picture_Draw
         Dim mZType As String
         Dim mPoint As System.Drawing.Point
         WithEvents picBox As PictureBox
-        Dim mMessge As String
+        Dim mMessage As String
 #End Region
 
 #Region "プロパティ"
@@ -66,7 +66,7 @@ Module Picture_Draw
                 picBox = value
             End Set
         End Property
-        Public Property ZoomTYype() As String
+        Public Property ZoomType() As String
             Get
                 Return mZType
             End Get
@@ -78,30 +78,27 @@ Module Picture_Draw
 
 #Region "ピクチャーバーのイベントを駆動＆メイン画面の設定を反映"
         Public Sub New()
-            ' ZoomType is read once here; later changes go through ZoomTYype. The preview starts
-            ' at 50,50 and zoom starts at 1.
-            mZType = ZoomType
+            ' Common.ZoomType is read once here; later changes go through the ZoomType property.
+            ' The preview starts at 50,50 and zoom starts at 1.
+            mZType = Common.ZoomType
             mZoom = 1
             mPrevTop = 50
             mPrevLeft = 50
         End Sub
-        Private Sub Main_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles picBox.KeyDown
+        Private Sub Pic_Zoom_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles picBox.KeyDown
             If flag_Snap = True And e.KeyCode = Keys.Enter Then
                 Dim dt As DateTime
                 dt = DateTime.Now
                 Dim dtstr As String = dt.TimeOfDay.ToString
-                dtstr = dtstr
                 dtstr = dtstr.Replace("/", "")
                 dtstr = dtstr.Replace(":", "")
                 dtstr = dtstr.Replace(".", "")
                 ' The name comes from the time of day only, e.g. 13:05:42.1234567 becomes
-                ' \New1305421234567.jpg.
+                ' /New1305421234567.jpg.
                 dtstr = "/New" & dtstr & ".jpg"
 
-                Dim MyG1 As System.Drawing.Graphics = Main.Pic_Cnv.CreateGraphics()
                 Dim bmp As New Bitmap(SnapX, SnapY)
-                MyG1.Dispose()
-                MyG1 = Graphics.FromImage(bmp)
+                Dim MyG1 As System.Drawing.Graphics = Graphics.FromImage(bmp)
 
                 ' The cursor offset inside the preview is scaled to zoomed-image pixels, then half
                 ' the snapshot size is subtracted to centre the snapshot on the cursor. Example:
@@ -152,8 +149,8 @@ Module Picture_Draw
                 e.Graphics.DrawString("画像サイズ:" & Img.Width & "×" & Img.Height & "倍率:" & Me.mZoom.ToString("F2"), MyFont1, MyBrush1, 0, 0)
             End If
 
-            e.Graphics.DrawString(mMessge, MyFont2, Brushes.Gold, Me.picBox.Width / 2 - 150, Me.picBox.Height / 10)
-            e.Graphics.DrawString(mMessge, MyFont2, Brushes.Black, Me.picBox.Width / 2 - 148, Me.picBox.Height / 10 + 2)
+            e.Graphics.DrawString(mMessage, MyFont2, Brushes.Gold, Me.picBox.Width / 2 - 150, Me.picBox.Height / 10)
+            e.Graphics.DrawString(mMessage, MyFont2, Brushes.Black, Me.picBox.Width / 2 - 148, Me.picBox.Height / 10 + 2)
 
 
         End Sub
@@ -199,10 +196,10 @@ Module Picture_Draw
             MyPreHeight = mPrevHeight
 
         End Sub
-        Private Sub PicZoom_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picBox.MouseWheel
+        Private Sub Pic_Zoom_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picBox.MouseWheel
 
             ' The step is the track bar value times 0.02, e.g. 10 gives 0.2 per wheel notch.
-            value_Baihen = CSng(Single.Parse(Main.track_Baihen.Value) * 0.02)
+            value_Baihen = CSng(Main.track_Baihen.Value * 0.02)
 
             If e.Delta > 0 Then
                 mZoom += value_Baihen
@@ -279,12 +276,12 @@ Module Picture_Draw
             mCpyX = -(Me.picBox.Width - (Img.Width * mZoom)) / 2
             mCpyY = -(Me.picBox.Height - (Img.Height * mZoom)) / 2
         End Sub
-        Public Sub OpenPicFile(ByVal sender As String)
+        Public Sub OpenPicFile(ByVal path As String)
             Try
                 ' On any failure the error goes to list_Err, and SetPos runs only after both loads
                 ' succeed.
                 Dim fs As New System.IO.FileStream( _
-                        sender, _
+                        path, _
                         System.IO.FileMode.Open, _
                         System.IO.FileAccess.Read)
                 ' The background keeps its own copy in memory, so the file can close at once.
@@ -298,7 +295,7 @@ Module Picture_Draw
                 If back IsNot Nothing Then back.Dispose()
 
                 Dim prev As Image = Img
-                Img = Bitmap.FromFile(sender)
+                Img = Bitmap.FromFile(path)
                 If prev IsNot Nothing Then prev.Dispose()
 
                 fs.Dispose()
@@ -308,7 +305,7 @@ Module Picture_Draw
             End Try
         End Sub
         Public Sub MylistMSG(ByVal s As String)
-            mMessge = CStr(s)
+            mMessage = s
         End Sub
         Public Sub Refresh()
 

@@ -30,7 +30,7 @@ Public Class MenuTests
                    f.ListPicFile.SetSelected(2, True)
                    f.Button24.PerformClick()
                    Assert.Equal({FldPath & "/a.jpg", FldPath & "/c.jpg"}, f.list_Work.Items.Cast(Of String)())
-                   Assert.StartsWith("2件", UI.Field(UI.Field(f, "aPD"), "mMessge"))
+                   Assert.StartsWith("2件", UI.Field(UI.Field(f, "aPD"), "mMessage"))
                    f.Button18.PerformClick()
                    Assert.Contains("2件", f.lb_SD1.Text)
                End Sub)
