@@ -32,31 +32,31 @@ Public Class PicCNV
         End Set
     End Property
 
-    Private Sub DrawPic_ChageScale(ByVal g As Graphics)
+    Private Sub DrawPic_ChangeScale(ByVal g As Graphics)
         g.DrawImage(Img, 0, 0, ImgX, ImgY)
     End Sub
     ''' <summary>
     ''' Each repaint draws at the current ImgX and ImgY, so new values show after the next repaint.
     ''' </summary>
-    Private Sub Button10_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PicConvert.Paint
-        DrawPic_ChageScale(e.Graphics)
+    Private Sub PicConvert_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PicConvert.Paint
+        DrawPic_ChangeScale(e.Graphics)
     End Sub
 
-    Sub Save_Convert(ByVal e As String)
+    Sub Save_Convert(ByVal folder As String)
         ' An exception on a file is logged and the remaining files are still converted. The
         ' completion message below is shown either way and points to the log.
         Try
             Dim crntTime As DateTime
-            Dim crntDir As String
+            Dim saveDir As String
             crntTime = DateTime.Now
             ' The folder name is the time of day with separators removed. For example,
             ' 13:05:07.1234567 gives New1305071234567.
-            crntDir = (crntTime.TimeOfDay).ToString
-            crntDir = crntDir.Replace("/", "")
-            crntDir = crntDir.Replace(":", "")
-            crntDir = crntDir.Replace(".", "")
-            crntDir = e & "/New" & crntDir
-            IO.Directory.CreateDirectory(crntDir)
+            saveDir = (crntTime.TimeOfDay).ToString
+            saveDir = saveDir.Replace("/", "")
+            saveDir = saveDir.Replace(":", "")
+            saveDir = saveDir.Replace(".", "")
+            saveDir = folder & "/New" & saveDir
+            IO.Directory.CreateDirectory(saveDir)
 
             For Each file As String In My.Forms.Main.list_Work.Items
                 Try
@@ -68,23 +68,23 @@ Public Class PicCNV
                     ImgScaleXY()
                     Dim saveBMP As New Bitmap(ImgX, ImgY)
                     Dim g As Graphics = Graphics.FromImage(saveBMP)
-                    DrawPic_ChageScale(g)
+                    DrawPic_ChangeScale(g)
                     g.Dispose()
                     ' Unchecked keeps the source file name and extension.
                     If My.Forms.Main.chk_CVwith.Checked = False Then
-                        saveBMP.Save(crntDir & "/" & IO.Path.GetFileName(file))
+                        saveBMP.Save(saveDir & "/" & IO.Path.GetFileName(file))
                     Else
                         ' If no format option is checked, this file is not saved.
                         If My.Forms.Main.op_CVjpg.Checked = True Then
-                            saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".jpg", Imaging.ImageFormat.Jpeg)
+                            saveBMP.Save(saveDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".jpg", Imaging.ImageFormat.Jpeg)
                         ElseIf My.Forms.Main.op_CVbmp.Checked = True Then
-                            saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".bmp", Imaging.ImageFormat.Bmp)
+                            saveBMP.Save(saveDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".bmp", Imaging.ImageFormat.Bmp)
                         ElseIf My.Forms.Main.op_CVpng.Checked = True Then
-                            saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".png", Imaging.ImageFormat.Png)
+                            saveBMP.Save(saveDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".png", Imaging.ImageFormat.Png)
                         ElseIf My.Forms.Main.op_CVgif.Checked = True Then
-                            saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".gif", Imaging.ImageFormat.Gif)
+                            saveBMP.Save(saveDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".gif", Imaging.ImageFormat.Gif)
                         ElseIf My.Forms.Main.op_CVtiff.Checked = True Then
-                            saveBMP.Save(crntDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".tiff", Imaging.ImageFormat.Tiff)
+                            saveBMP.Save(saveDir & "/" & IO.Path.GetFileNameWithoutExtension(file) & ".tiff", Imaging.ImageFormat.Tiff)
                         End If
                     End If
                     saveBMP.Dispose()

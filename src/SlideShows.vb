@@ -53,11 +53,11 @@ Friend Module Slideshows
         ' 画像描画（Paint時に呼ばれる）
         '==========================
         Private Sub SHOW_Picture(sender As Object, e As PaintEventArgs) Handles picSlideShow.Paint
-            ''' カラーマトリックスの定義
+            ' カラーマトリックスの定義
             Dim cm As New ColorMatrix
             cm.Matrix33 = matrix_N
 
-            ''' 画像属性の定義 ※拡大した時に綺麗に表示するため
+            ' 画像属性の定義 ※拡大した時に綺麗に表示するため
             Dim ia As New ImageAttributes
             ia.SetColorMatrix(cm)
 
@@ -128,9 +128,9 @@ Friend Module Slideshows
             mPosY = (picSlideShow.Height - Img.Height * mZoom) / 2
 
         End Sub
-        Public Sub OpenPicFile(sender As String)
+        Public Sub OpenPicFile(path As String)
             Try
-                Dim fs As FileStream = New FileStream(sender, FileMode.Open, FileAccess.Read)
+                Dim fs As FileStream = New FileStream(path, FileMode.Open, FileAccess.Read)
                 ' The background keeps its own copy in memory, so the file can close at once.
                 Dim ms As New MemoryStream()
                 fs.CopyTo(ms)
@@ -142,7 +142,7 @@ Friend Module Slideshows
                 Main.Pic_Back.Image = Image.FromStream(ms)
                 If back IsNot Nothing Then back.Dispose()
                 Dim prev As Image = Img
-                Img = Image.FromFile(sender)
+                Img = Image.FromFile(path)
                 If prev IsNot Nothing Then prev.Dispose()
                 fs.Dispose()
             Catch ex As Exception
