@@ -39,14 +39,14 @@ Module Print_img
                 cnt_img += 1
                 Exit Sub
             End Try
-            Dim tmpy As Integer
-            Dim tmpx As Integer
-            tmpx = 0
-            tmpy = 0
+            Dim offsetY As Integer
+            Dim offsetX As Integer
+            offsetX = 0
+            offsetY = 0
             Dim x2, y2 As Single
             If Main.op_PRN_S1.Checked = True Then
-                x2 = CInt(Img.Width)
-                y2 = CInt(Img.Height)
+                x2 = Img.Width
+                y2 = Img.Height
             ElseIf Main.op_PRN_S2.Checked = True Then
                 ' Scales to the limiting side, keeping the aspect ratio.
                 If Width / Img.Width > Height / Img.Height Then
@@ -57,19 +57,19 @@ Module Print_img
                     x2 = Img.Width * (Width / Img.Width)
                 End If
             ElseIf Main.op_PRN_S3.Checked = True Then
-                x2 = CInt(Width)
-                y2 = CInt(Height)
+                x2 = Width
+                y2 = Height
             End If
             If Main.chk_PRN_center.Checked = True Then
                 ' The offset is negative when the drawn size exceeds the printable area.
-                tmpx = CInt((Width - x2) / 2)
-                tmpy = CInt((Height - y2) / 2)
+                offsetX = CInt((Width - x2) / 2)
+                offsetY = CInt((Height - y2) / 2)
             Else
-                tmpx = 0
-                tmpy = 0
+                offsetX = 0
+                offsetY = 0
             End If
-            e.Graphics.DrawImage(Img, e.MarginBounds.Left + tmpx, _
-                            e.MarginBounds.Top + tmpy, x2, y2)
+            e.Graphics.DrawImage(Img, e.MarginBounds.Left + offsetX, _
+                            e.MarginBounds.Top + offsetY, x2, y2)
             Img.Dispose()
             cnt_img += 1
         Else
@@ -77,22 +77,21 @@ Module Print_img
             Dim w2 As Single
             Dim h2 As Single
             Dim spx, spy As Integer
-            Dim tmpx As Single
-            Dim tmpy As Single
+            Dim cellHeight As Single
+            Dim cellWidth As Single
             drx = 0
             dry = 0
             w2 = 0
             h2 = 0
             spx = Main.txt_PRN_spx.Text
             spy = Main.txt_PRN_spy.Text
-            ' tmpy is the cell width for cmb_PRN_Y columns with spx gaps, and tmpx is the cell
-            ' height for cmb_PRN_T rows with spy gaps. Example: width 700, 3 columns, gap 20 gives
+            ' cellWidth is for cmb_PRN_Y columns with spx gaps, and cellHeight for cmb_PRN_T rows
+            ' with spy gaps. Example: width 700, 3 columns, gap 20 gives
             ' (700-40)/3 = 220.
-            tmpy = (Width - (Main.txt_PRN_spx.Text * (Main.cmb_PRN_Y.Text - 1))) / Main.cmb_PRN_Y.Text
-            tmpx = (Height - (Main.txt_PRN_spy.Text * (Main.cmb_PRN_T.Text - 1))) / Main.cmb_PRN_T.Text
+            cellWidth = (Width - (Main.txt_PRN_spx.Text * (Main.cmb_PRN_Y.Text - 1))) / Main.cmb_PRN_Y.Text
+            cellHeight = (Height - (Main.txt_PRN_spy.Text * (Main.cmb_PRN_T.Text - 1))) / Main.cmb_PRN_T.Text
             ' Fills up to cnt_PP cells and stops early once the list runs out.
             For j As Integer = 0 To cnt_PP - 1
-                Dim cnt_v As Integer = j
                 If cnt_img = Main.list_Work.Items.Count Then
                     Exit For
                 Else
@@ -104,27 +103,27 @@ Module Print_img
                         cnt_img += 1
                         Continue For
                     End Try
-                    If tmpy - Img.Width > tmpx - Img.Height Then
-                        h2 = Img.Height * (tmpx / Img.Height)
-                        w2 = Img.Width * (tmpx / Img.Height)
+                    If cellWidth - Img.Width > cellHeight - Img.Height Then
+                        h2 = Img.Height * (cellHeight / Img.Height)
+                        w2 = Img.Width * (cellHeight / Img.Height)
                         ' Fits the cell height first, and refits by width if that is too wide.
-                        If w2 > tmpy Then
-                            h2 = Img.Height * (tmpy / Img.Width)
-                            w2 = Img.Width * (tmpy / Img.Width)
+                        If w2 > cellWidth Then
+                            h2 = Img.Height * (cellWidth / Img.Width)
+                            w2 = Img.Width * (cellWidth / Img.Width)
                         End If
                     Else
                         ' Fits the cell width first, and refits by height if that is too tall.
-                        h2 = Img.Height * (tmpy / Img.Width)
-                        w2 = Img.Width * (tmpy / Img.Width)
-                        If h2 > tmpx Then
-                            h2 = Img.Height * (tmpx / Img.Height)
-                            w2 = Img.Width * (tmpx / Img.Height)
+                        h2 = Img.Height * (cellWidth / Img.Width)
+                        w2 = Img.Width * (cellWidth / Img.Width)
+                        If h2 > cellHeight Then
+                            h2 = Img.Height * (cellHeight / Img.Height)
+                            w2 = Img.Width * (cellHeight / Img.Height)
                         End If
                     End If
 
                     If Main.chk_PRN_center.Checked = True Then
-                        drx = tmpy / 2 - w2 / 2
-                        dry = tmpx / 2 - h2 / 2
+                        drx = cellWidth / 2 - w2 / 2
+                        dry = cellHeight / 2 - h2 / 2
                     Else
                         drx = 0
                         dry = 0
@@ -132,8 +131,8 @@ Module Print_img
 
                     ' Column is index Mod columns and row is the floored index / columns: with 3
                     ' columns, index 4 is column 1, row 1.
-                    X = Int(cnt_v Mod Main.cmb_PRN_Y.Text) * tmpy + Int(cnt_v Mod Main.cmb_PRN_Y.Text) * spx + drx
-                    Y = Int(cnt_v / Main.cmb_PRN_Y.Text) * tmpx + Int(cnt_v / Main.cmb_PRN_Y.Text) * spy + dry
+                    X = Int(j Mod Main.cmb_PRN_Y.Text) * cellWidth + Int(j Mod Main.cmb_PRN_Y.Text) * spx + drx
+                    Y = Int(j / Main.cmb_PRN_Y.Text) * cellHeight + Int(j / Main.cmb_PRN_Y.Text) * spy + dry
                     e.Graphics.DrawImage(Img, e.MarginBounds.Left + X, _
                                      e.MarginBounds.Top + Y, w2, h2)
                     Img.Dispose()
@@ -144,15 +143,13 @@ Module Print_img
         End If
 
     End Sub
-    Public Sub Print_Go(ByVal e As String)
+    Public Sub Print_Go(ByVal mode As String)
         ' PrintDocument オブジェクトを作成
         Dim pd As New System.Drawing.Printing.PrintDocument()
         ' PrintPage イベントに印刷処理を行うメソッドを設定する
         AddHandler pd.PrintPage, AddressOf pd_PrintPage
         pd.DefaultPageSettings.PaperSize = Main.cmb_Psize.SelectedItem
         pd.DefaultPageSettings.Margins = New System.Drawing.Printing.Margins(Main.txt_PRN_ML.Text, Main.txt_PRN_MR.Text, Main.txt_PRN_MT.Text, Main.txt_PRN_MB.Text)
-        ' This toggle is overwritten by the orientation option just below.
-        pd.DefaultPageSettings.Landscape = Not (pd.DefaultPageSettings.Landscape)
         If Main.op_PRN_Ptate.Checked = True Then
             pd.DefaultPageSettings.Landscape = False
         Else
@@ -170,12 +167,12 @@ Module Print_img
         End If
         ' HasMorePages is never set, so each Print call emits one page and printing repeats it
         ' once per page.
-        If e = "PRINT" Then
+        If mode = "PRINT" Then
             cnt_img = 0
             For i As Integer = 0 To cnt_Loop - 1
                 pd.Print()
             Next
-        ElseIf e = "PREVIEW" Then
+        ElseIf mode = "PREVIEW" Then
             'print preivew
             'インスタンスを生成する
             Dim ppd As New PrintPreviewDialog()
