@@ -11,7 +11,6 @@ Module LoadSave
         Dim r As New System.IO.StreamReader(fname, System.Text.Encoding.Default)
         Do
             tLine = r.ReadLine
-            SplitLine = Split(tLine, ",", , CompareMethod.Binary)
             If tLine Is Nothing Then
                 Exit Do
             Else

@@ -1,7 +1,7 @@
 Partial Public Class Main
     Inherits Form
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'ワークスペースを求める
         Dim workingRect As Rectangle = Screen.PrimaryScreen.WorkingArea
 
@@ -16,33 +16,30 @@ Partial Public Class Main
         Pic_SlideShow.Location = New Point(0, 0)
         Pic_SlideShow.Size = New Size(workingRect.Width, workingRect.Height)
         'ボタン画像の設定
-        If True Then
-            ' Bitmap.FromFile throws if a button image is missing, which stops the rest of the
-            ' load. Each image file stays locked while its bitmap is in use.
-            Button22.Image = Bitmap.FromFile(crntDir + "/btn/btn1.gif")
-            Button23.Image = Bitmap.FromFile(crntDir + "/btn/btn2.gif")
-            Button24.Image = Bitmap.FromFile(crntDir + "/btn/btn4.gif")
-            Button10.Image = Bitmap.FromFile(crntDir + "/btn/btn_b1.gif")
-            Button11.Image = Bitmap.FromFile(crntDir + "/btn/btn_b2.gif")
-            Button12.Image = Bitmap.FromFile(crntDir + "/btn/btn_b3.gif")
-            Button13.Image = Bitmap.FromFile(crntDir + "/btn/btn_b4.gif")
-            Button14.Image = Bitmap.FromFile(crntDir + "/btn/btn_z5.gif")
-            Button15.Image = Bitmap.FromFile(crntDir + "/btn/btn_z4.gif")
-            btn_End.Image = Bitmap.FromFile(crntDir + "/btn/btn_end.gif")
-            Button16.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb1.gif")
-            Button17.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb2.gif")
-            Button18.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb3.gif")
-            Button19.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb4.gif")
-            Button20.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb5.gif")
-            Button21.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb6.gif")
-            btn_SetFolda.Image = Bitmap.FromFile(crntDir + "/btn/btn_f1.gif")
-            btn_Search.Image = Bitmap.FromFile(crntDir + "/btn/btn_f2.gif")
-            btn_Snap.Image = Bitmap.FromFile(crntDir + "/btn/btn_snp.gif")
-            btn_Tn.Image = Bitmap.FromFile(crntDir + "/btn/btn_tn.gif")
-            btn_Back.Image = Bitmap.FromFile(crntDir + "/btn/btn_back.gif")
-            btn_Next.Image = Bitmap.FromFile(crntDir + "/btn/btn_next.gif")
-
-        End If
+        ' Bitmap.FromFile throws if a button image is missing, which stops the rest of the
+        ' load. Each image file stays locked while its bitmap is in use.
+        Button22.Image = Bitmap.FromFile(crntDir + "/btn/btn1.gif")
+        Button23.Image = Bitmap.FromFile(crntDir + "/btn/btn2.gif")
+        Button24.Image = Bitmap.FromFile(crntDir + "/btn/btn4.gif")
+        Button10.Image = Bitmap.FromFile(crntDir + "/btn/btn_b1.gif")
+        Button11.Image = Bitmap.FromFile(crntDir + "/btn/btn_b2.gif")
+        Button12.Image = Bitmap.FromFile(crntDir + "/btn/btn_b3.gif")
+        Button13.Image = Bitmap.FromFile(crntDir + "/btn/btn_b4.gif")
+        Button14.Image = Bitmap.FromFile(crntDir + "/btn/btn_z5.gif")
+        Button15.Image = Bitmap.FromFile(crntDir + "/btn/btn_z4.gif")
+        btn_End.Image = Bitmap.FromFile(crntDir + "/btn/btn_end.gif")
+        Button16.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb1.gif")
+        Button17.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb2.gif")
+        Button18.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb3.gif")
+        Button19.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb4.gif")
+        Button20.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb5.gif")
+        Button21.Image = Bitmap.FromFile(crntDir + "/btn/btn_tb6.gif")
+        btn_SetFolda.Image = Bitmap.FromFile(crntDir + "/btn/btn_f1.gif")
+        btn_Search.Image = Bitmap.FromFile(crntDir + "/btn/btn_f2.gif")
+        btn_Snap.Image = Bitmap.FromFile(crntDir + "/btn/btn_snp.gif")
+        btn_Tn.Image = Bitmap.FromFile(crntDir + "/btn/btn_tn.gif")
+        btn_Back.Image = Bitmap.FromFile(crntDir + "/btn/btn_back.gif")
+        btn_Next.Image = Bitmap.FromFile(crntDir + "/btn/btn_next.gif")
         pnl_Thumb.BorderStyle = BorderStyle.None
         pnl_Menu.Height = 55
         pnl_Menu.Dock = DockStyle.Top
@@ -53,8 +50,8 @@ Partial Public Class Main
         Pic_Zoom.Location = New Point(0, 100)
         Pic_Zoom.Dock = DockStyle.Fill
         tb_List.Height = Splc.Panel1.Height - 150
-        MyPreWidth = (Pic_Zoom.Width / (11 - Int(track_Prev.Value)))
-        MyPreHeight = (Pic_Zoom.Height / (11 - Int(track_Prev.Value)))
+        MyPreWidth = Pic_Zoom.Width / (11 - track_Prev.Value)
+        MyPreHeight = Pic_Zoom.Height / (11 - track_Prev.Value)
         cmb_OP_ZoomType.Items.Add("前回の倍率を維持")
         cmb_OP_ZoomType.Items.Add("画面幅に合わせる")
         cmb_OP_ZoomType.Items.Add("画面高に合わせる")
@@ -66,7 +63,7 @@ Partial Public Class Main
         Call Load_Config()
         'デフォルトフォルダの表示
         txt_OP_FoldaName.Text = FldPath
-        pic_thumb.Height = Int(thumbY * thumbR)
+        pic_thumb.Height = thumbY * thumbR
         pic_thumb.Dock = DockStyle.Top
         aPD.Picture = Pic_Zoom
         aTN.Picture = pic_thumb
@@ -98,15 +95,12 @@ Partial Public Class Main
     Private Sub btn_SetFolda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SetFolda.Click, btn_OP_Setfold.Click
         '画像フォルダ選択ダイアログ
         Dim dlg As New FolderBrowserDialog
-        Dim PP As String
         '↓説明
         dlg.Description = "画像フォルダを選択してください。"
         '↓初め 選択状態のフォルダ
         dlg.SelectedPath = 17
-        'a. 
-        PP = FldPath
-        'b.保存されたフォルダが存在したら、
-        If IO.Directory.Exists(PP) = True Then
+        '保存されたフォルダが存在したら、
+        If IO.Directory.Exists(FldPath) = True Then
         Else
             ' If the saved folder no longer exists, the sample folder is used. FldPath keeps this
             ' change even when the dialog is cancelled.
@@ -115,7 +109,7 @@ Partial Public Class Main
 
         '開いている場所
         Try
-            'a. ディレクトリの文字列の最後が \ でない
+            'ディレクトリの文字列の最後が \ でない
             If FldPath.EndsWith("\") = False Then
                 ' The trailing backslash stays in FldPath if the user cancels. A path chosen in
                 ' the dialog replaces it.
@@ -129,11 +123,10 @@ Partial Public Class Main
         'ダイアログを表示する
         If dlg.ShowDialog() = DialogResult.OK Then
             ' フォルダパスを表示する
-            ' c.表示
             FldPath = dlg.SelectedPath
             ' GetAllFiles runs only on OK, so cancelling leaves the current file list unchanged.
             txt_OP_FoldaName.Text = FldPath
-            'd.Readall処理呼ぶ
+            'Readall処理呼ぶ
             Call GetAllFiles(FldPath)
         End If
         ' ダイアログオブジェクトの解放

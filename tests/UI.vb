@@ -40,7 +40,7 @@ Module UI
         If err IsNot Nothing Then err.Throw()
     End Sub
 
-    ''' <summary>A new default instance of Main, shown, so that Form1_Load has run.</summary>
+    ''' <summary>A new default instance of Main, shown, so that Main_Load has run.</summary>
     Function Start() As Main
         My.Forms.Main = Nothing
         Dim f As Main = My.Forms.Main
