@@ -132,9 +132,9 @@ Module Picture_Draw
             If flag_Snap = True Then
                 ' The frame is centred because mouse move puts the cursor's image point at the
                 ' view centre, the same point the snapshot is centred on.
-                Dim driftX As Integer = CInt(Main.Pic_Zoom.Width / 2 - SnapX / 2)
-                Dim driftY As Integer = CInt(Main.Pic_Zoom.Height / 2 - SnapY / 2)
-                e.Graphics.DrawRectangle(Pens.Gold, driftX, driftY, SnapX, SnapY)
+                Dim frameLeft As Integer = CInt(Main.Pic_Zoom.Width / 2 - SnapX / 2)
+                Dim frameTop As Integer = CInt(Main.Pic_Zoom.Height / 2 - SnapY / 2)
+                e.Graphics.DrawRectangle(Pens.Gold, frameLeft, frameTop, SnapX, SnapY)
                 e.Graphics.DrawString("エンターキーで撮影！", MyFont2, Brushes.Gold, Me.picBox.Width / 2 - 150, 0)
                 ' Each text is drawn twice, 2 px apart, so it reads on light and dark images.
                 e.Graphics.DrawString("エンターキーで撮影！", MyFont2, Brushes.Black, Me.picBox.Width / 2 + 2 - 150, 2)
